@@ -106,7 +106,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Protected Overridable Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Call seiseki()
         End
     End Sub
