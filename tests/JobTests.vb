@@ -119,6 +119,10 @@ Public Class JobTests
         Assert.Equal({ba.ToString, bb.ToString, x.ToString, y.ToString}, {drill.Label2.Text, drill.Label4.Text, drill.Label10.Text, drill.Label11.Text})
         Answer(drill, "10", "24")
         Assert.Equal({"×", "1", "2", "50"}, {drill.Label7.Text, drill.Label16.Text, drill.Label18.Text, drill.Label20.Text})
+        drill.Button2.PerformClick()
+        Answer(drill, "5", "12")
+        ' 2 right of 3 is 66.67, rounded half up.
+        Assert.Equal("67", drill.Label20.Text)
     End Sub
 
     <Fact>
@@ -183,16 +187,12 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Rules_LeastCommonMultipleAndHalfUpScore()
+    Sub Rules_LeastCommonMultiple()
+        ' A common factor, coprime numbers, and one number dividing the other.
         For Each c In {({4, 6, 12}), ({3, 5, 15}), ({3, 9, 9})}
             ba = c(0) : bb = c(1)
             saisyo_koubaisu()
             Assert.Equal(c(2), lcm)
         Next
-        My.MyProject.Forms.Form2.Show()
-        My.MyProject.Forms.Form2.Button1.PerformClick()
-        mon = 2 : sei = 1
-        Answer(My.MyProject.Forms.Form1, "5", "12")
-        Assert.Equal("67", My.MyProject.Forms.Form1.Label20.Text)
     End Sub
 End Class
