@@ -69,6 +69,12 @@ Public Class JobTests
             Select(Function(line) line.Split(","c).Select(Function(v) v.Trim()).ToArray()).ToArray()
     End Function
 
+    ''' <summary>The two header lines of a grade file and the given number of sessions.</summary>
+    Private Shared Function Sessions(count As Integer) As IEnumerable(Of String)
+        Return {"算数,分数,12,さくら", "回数,問題数,正解数,点数,開始時,終了時,経過時間(分)"}.
+            Concat(Enumerable.Range(1, count).Select(Function(k) $"{k},2,1,50,a,b,3"))
+    End Function
+
     <Fact>
     Sub Start_SplashShowsThenOpensMenu()
         With My.MyProject.Forms
@@ -144,6 +150,27 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Sub Level1_SaveFillsTheFileThenKeepsOneItCannotRead()
+        Dim grades = Path.Combine(data, "level1/seisekif.csv")
+        File.WriteAllLines(grades, Sessions(48))
+        ' 終了 before any answer is marked, then the 50th session.
+        mon = 0 : sei = 0
+        Assert.Equal(0, Notices(AddressOf seiseki))
+        mon = 2 : sei = 1
+        Assert.Equal(0, Notices(AddressOf seiseki))
+        Dim saved = Rows("level1/seisekif.csv")
+        Assert.Equal(52, saved.Length)
+        Assert.Equal({"48", "2", "1", "50", "a", "b", "3"}, saved(49))
+        Assert.Equal({"49", "0", "0", "0"}, saved(50).Take(4))
+        Assert.Equal({"50", "2", "1", "50"}, saved(51).Take(4))
+        ' 52 lines are more than yomu holds: the save says so, keeps the file and lets it go.
+        Dim kept = File.ReadAllBytes(grades)
+        Assert.Equal(1, Notices(AddressOf seiseki))
+        Assert.Equal(kept, File.ReadAllBytes(grades))
+        File.Open(grades, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
+    End Sub
+
+    <Fact>
     Sub Level2_DrillSavesWithItsNumberAndNameToItsOwnFile()
         My.MyProject.Forms.Form2.Show()
         My.MyProject.Forms.Form2.Button2.PerformClick()
@@ -161,6 +188,12 @@ Public Class JobTests
         Assert.Equal({"1", "2", "1", "50", dtss.ToString}, saved(2).Take(5))
         Assert.InRange(CDbl(saved(2)(6)), 0, 60)
         Assert.False(File.Exists(Path.Combine(data, "level1/seisekif.csv")))
+        ' A level 2 file that cannot be read is kept as it is.
+        Dim grades = Path.Combine(data, "level2/seisekif2.csv")
+        File.WriteAllLines(grades, Sessions(50))
+        Dim kept = File.ReadAllBytes(grades)
+        Assert.Equal(1, Notices(AddressOf seisekil2))
+        Assert.Equal(kept, File.ReadAllBytes(grades))
     End Sub
 
     <Fact>
