@@ -154,7 +154,6 @@ Module Module1
     ''' and writes seisekif2.csv.
     ''' </summary>
     Sub seisekil2()
-        ' Set to False when the grade file is there but cannot be read, so that it is kept as it is.
         Dim kakikomu As Boolean = True
         Try
             Call yomu2()
