@@ -248,8 +248,7 @@ Module Module1
     Sub yomu()
         mmfile = dvmei + ":\KCAI_V\KCAI_VDATA\level1\seisekif.csv"
         Using objStreamReader As New System.IO.StreamReader(mmfile)
-            Dim buf, tt2(), t2 As String
-            Dim mm(100) As String
+            Dim buf, tt2() As String
             buf = objStreamReader.ReadLine()
             n = 0
             Dim i, j As Integer
@@ -259,17 +258,12 @@ Module Module1
             ' are not read.
             Do While buf <> ""
                 tt2 = Split(buf, ",")
-                t2 = ""
                 For j = 0 To UBound(tt2)
                     ' Each field is taken as it stands, so old rows are written back unchanged.
-                    t2 = t2 + tt2(j)
-                    mm(j) = t2
-                    t2 = ""
                     ' km has rows and columns 0 to 50, so a file longer than 51 lines throws here.
-                    km(i, j) = mm(j)
+                    km(i, j) = tt2(j)
                 Next
                 i = i + 1
-                t2 = " "
                 buf = objStreamReader.ReadLine()
                 n = n + 1
             Loop
@@ -293,23 +287,17 @@ Module Module1
     Sub yomu2()
         mmfile2 = dvmei + ":\KCAI_V\KCAI_VDATA\level2\seisekif2.csv"
         Using objStreamReader As New System.IO.StreamReader(mmfile2)
-            Dim buf, tt2(), t2 As String
-            Dim mm(100) As String
+            Dim buf, tt2() As String
             buf = objStreamReader.ReadLine()
             n = 0
             Dim i, j As Integer
             i = 0
             Do While buf <> ""
                 tt2 = Split(buf, ",")
-                t2 = ""
                 For j = 0 To UBound(tt2)
-                    t2 = t2 + tt2(j)
-                    mm(j) = t2
-                    t2 = ""
-                    km(i, j) = mm(j)
+                    km(i, j) = tt2(j)
                 Next
                 i = i + 1
-                t2 = " "
                 buf = objStreamReader.ReadLine()
                 n = n + 1
             Loop
@@ -334,23 +322,17 @@ Module Module1
     Sub seisekih_level1()
         mmfile = dvmei + ":\KCAI_V\KCAI_VDATA\level1\seisekif.csv"
         Using objStreamReader As New System.IO.StreamReader(mmfile)
-            Dim buf, tt2(), t2 As String
-            Dim mm(100) As String
+            Dim buf, tt2() As String
             buf = objStreamReader.ReadLine()
             n = 0
             Dim i, j As Integer
             i = 0
             Do While buf <> ""
                 tt2 = Split(buf, ",")
-                t2 = ""
                 For j = 0 To UBound(tt2)
-                    t2 = t2 + " " + tt2(j)
-                    mm(j) = t2
-                    t2 = ""
-                    km(i, j) = mm(j)
+                    km(i, j) = " " + tt2(j)
                 Next
                 i = i + 1
-                t2 = " "
                 buf = objStreamReader.ReadLine()
                 n = n + 1
             Loop
@@ -415,23 +397,17 @@ Module Module1
     Sub seisekih_level2()
         mmfile2 = dvmei + ":\KCAI_V\KCAI_VDATA\level2\seisekif2.csv"
         Using objStreamReader As New System.IO.StreamReader(mmfile2)
-            Dim buf, tt2(), t2 As String
-            Dim mm(100) As String
+            Dim buf, tt2() As String
             buf = objStreamReader.ReadLine()
             n = 0
             Dim i, j As Integer
             i = 0
             Do While buf <> ""
                 tt2 = Split(buf, ",")
-                t2 = ""
                 For j = 0 To UBound(tt2)
-                    t2 = t2 + " " + tt2(j)
-                    mm(j) = t2
-                    t2 = ""
-                    km(i, j) = mm(j)
+                    km(i, j) = " " + tt2(j)
                 Next
                 i = i + 1
-                t2 = " "
                 buf = objStreamReader.ReadLine()
                 n = n + 1
             Loop
