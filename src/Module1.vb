@@ -348,8 +348,7 @@ Module Module1
             Next
             With Form3
                 .Label1.Text = "分数計算レベル1成績記録表"
-                Dim now1 As Date = Now
-                .Label2.Text = now1.ToString
+                .Label2.Text = Now.ToString
                 .ListView1.Items.Clear()
                 .ListView2.Items.Clear()
                 .ListView2.View = View.Details
@@ -423,8 +422,7 @@ Module Module1
             Next
             With Form3
                 .Label1.Text = "分数計算レベル2成績記録表"
-                Dim now1 As Date = Now
-                .Label2.Text = now1.ToString
+                .Label2.Text = Now.ToString
                 .ListView1.Items.Clear()
                 .ListView2.Items.Clear()
                 .ListView2.View = View.Details
