@@ -1,11 +1,11 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' One test a job of the drill, through the forms as the program joins them, then the rules that
-''' the jobs rest on. Module1's state and the default forms are global, so each test starts with
-''' its own data folder and fresh forms.
+''' The splash, the menu, both drills and the grade records, through the forms as the program
+''' joins them, then the rule the drills rest on. Module1's state and the default forms are
+''' global, so each test starts with its own data folder and fresh forms.
 ''' </summary>
-Public Class JobTests
+Public Class DrillTests
     Implements IDisposable
 
     Private ReadOnly data As String
